@@ -213,13 +213,14 @@ Public Module Harness
     End Sub
 
     ''' <summary>
-    ''' The write-back job. Of three roots read from the dataset (in each root list), the first is
+    ''' The write-back job. Of five roots read from the dataset (in each root list), the first is
     ''' changed with everything below it and given new values, the second is flagged neither new nor
-    ''' changed, and the third keeps its flags off but has every item below it, at every level, in
-    ''' the deleted lists. A fourth root with its tree comes new from another dataset.
+    ''' changed, and the third to fifth keep their flags off but have the items one, two and three
+    ''' levels below them in the deleted lists, which takes those items' children too. A sixth root
+    ''' with its tree comes new from another dataset.
     ''' </summary>
     Public Sub AssertWritesBack(ByVal c As ConvertorCase)
-        Dim ds = Fill(c.NewDataset(), 3)
+        Dim ds = Fill(c.NewDataset(), 5)
         Dim entity As Object = c.NewConvertor().LoadDatasetIntoCollection(ds)
         Dim loaded = Items(entity)
         Dim source = Fill(c.NewDataset(), 1)
@@ -231,16 +232,26 @@ Public Module Harness
             Dim roots = pair.First
             If roots.Count = 0 OrElse Not c.Written(ds.Tables(roots(0).GetType().Name)) Then Continue For
             changed.Add(roots(0)) : changed.AddRange(Items(roots(0)))
-            For Each item In Items(roots(1)).Append(roots(1)).Append(roots(2))
-                expected(RowOf(ds, item, loaded)) = DataRowState.Unchanged
+            For Each root In roots.Cast(Of Object).Skip(1)
+                For Each item In Items(root).Prepend(root)
+                    expected(RowOf(ds, item, loaded)) = DataRowState.Unchanged
+                Next
             Next
-            For Each owner In Items(roots(2)).Prepend(roots(2)).ToList()
-                For Each list In KeptLists(owner)
-                    Dim deleted = DeletedListOf(owner, list)
-                    For Each item In list
-                        If deleted Is Nothing OrElse Not c.Written(ds.Tables(item.GetType().Name)) Then Continue For
-                        deleted.Add(item)
-                        expected(RowOf(ds, item, loaded)) = DataRowState.Deleted
+            For depth = 1 To 3
+                Dim owners As New List(Of Object) From {roots(1 + depth)}
+                For level = 2 To depth
+                    owners = owners.SelectMany(Function(o) KeptLists(o).SelectMany(Function(l) l.Cast(Of Object))).ToList()
+                Next
+                For Each owner In owners
+                    For Each list In KeptLists(owner)
+                        Dim deleted = DeletedListOf(owner, list)
+                        For Each item In list
+                            If deleted Is Nothing OrElse Not c.Written(ds.Tables(item.GetType().Name)) Then Continue For
+                            deleted.Add(item)
+                            For Each gone In Items(item).Prepend(item).Where(Function(x) c.Written(ds.Tables(x.GetType().Name)))
+                                expected(RowOf(ds, gone, loaded)) = DataRowState.Deleted
+                            Next
+                        Next
                     Next
                 Next
             Next
