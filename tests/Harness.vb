@@ -7,7 +7,6 @@ Imports TALMEBEX.Services.Base.BusinessObjects
 ''' LoadCollectionIntoDataset writes (the tables with a primary key, less those named as read only).
 ''' </summary>
 Public Class ConvertorCase
-    Public Property Name As String
     Public Property DatasetFactory As Func(Of DataSet)
     Public Property ConvertorFactory As Func(Of Object)
     Public Property ReadOnlyTables As String() = {}
@@ -23,10 +22,6 @@ Public Class ConvertorCase
     Public Function Written(ByVal table As DataTable) As Boolean
         Return table.PrimaryKey.Length = 1 AndAlso Not ReadOnlyTables.Contains(table.TableName)
     End Function
-
-    Public Overrides Function ToString() As String
-        Return Name
-    End Function
 End Class
 
 ''' <summary>
@@ -38,19 +33,19 @@ Public Module Harness
     Private _counter As Integer
 
     Public ReadOnly Cases As New Dictionary(Of String, ConvertorCase) From {
-        {"Vendor", New ConvertorCase With {.Name = "Vendor", .DatasetFactory = Function() New VendorDataset(), .ConvertorFactory = Function() New VendorConvertor()}},
-        {"VendorRSR", New ConvertorCase With {.Name = "VendorRSR", .DatasetFactory = Function() New VendorRSRDataset(), .ConvertorFactory = Function() New VendorRSRConvertor()}},
-        {"Owner", New ConvertorCase With {.Name = "Owner", .DatasetFactory = Function() New OwnerDataset(), .ConvertorFactory = Function() New OwnerConvertor(), .ReadOnlyTables = {"VendorAddress"}}},
-        {"OwnerReadOnly", New ConvertorCase With {.Name = "OwnerReadOnly", .DatasetFactory = Function() New OwnerDatasetReadOnly(), .ConvertorFactory = Function() New OwnersReadOnlyConvertor()}},
-        {"Chains", New ConvertorCase With {.Name = "Chains", .DatasetFactory = Function() New ChainsDataset(), .ConvertorFactory = Function() New ChainsConvertor()}},
-        {"ChainsReadOnly", New ConvertorCase With {.Name = "ChainsReadOnly", .DatasetFactory = Function() New ChainsDatasetReadOnly(), .ConvertorFactory = Function() New ChainsReadOnlyConvertor()}},
-        {"Wholesalers", New ConvertorCase With {.Name = "Wholesalers", .DatasetFactory = Function() New WholesalersDataset(), .ConvertorFactory = Function() New WholesalerConvertor()}},
-        {"WholesalerReadOnly", New ConvertorCase With {.Name = "WholesalerReadOnly", .DatasetFactory = Function() New WholesalerDatasetReadOnly(), .ConvertorFactory = Function() New WholesalerReadOnlyConvertor()}},
-        {"PriceSurvey", New ConvertorCase With {.Name = "PriceSurvey", .DatasetFactory = Function() New PriceSurveyDataset(), .ConvertorFactory = Function() New PriceSurveyConvertor()}},
-        {"GroupTraining", New ConvertorCase With {.Name = "GroupTraining", .DatasetFactory = Function() New GroupTrainingDataset(), .ConvertorFactory = Function() New GroupTrainingConvertor()}},
-        {"FI", New ConvertorCase With {.Name = "FI", .DatasetFactory = Function() New FIDataset(), .ConvertorFactory = Function() New FIConvertor()}},
-        {"VendorRisk", New ConvertorCase With {.Name = "VendorRisk", .DatasetFactory = Function() New VendorRiskDataset(), .ConvertorFactory = Function() New VendorRiskConvertor()}},
-        {"VendorPeerGroup", New ConvertorCase With {.Name = "VendorPeerGroup", .DatasetFactory = Function() New VendorPeerGroupDataset(), .ConvertorFactory = Function() New VendorPeerGroupConvertor()}}}
+        {"Vendor", New ConvertorCase With {.DatasetFactory = Function() New VendorDataset(), .ConvertorFactory = Function() New VendorConvertor()}},
+        {"VendorRSR", New ConvertorCase With {.DatasetFactory = Function() New VendorRSRDataset(), .ConvertorFactory = Function() New VendorRSRConvertor()}},
+        {"Owner", New ConvertorCase With {.DatasetFactory = Function() New OwnerDataset(), .ConvertorFactory = Function() New OwnerConvertor(), .ReadOnlyTables = {"VendorAddress"}}},
+        {"OwnerReadOnly", New ConvertorCase With {.DatasetFactory = Function() New OwnerDatasetReadOnly(), .ConvertorFactory = Function() New OwnersReadOnlyConvertor()}},
+        {"Chains", New ConvertorCase With {.DatasetFactory = Function() New ChainsDataset(), .ConvertorFactory = Function() New ChainsConvertor()}},
+        {"ChainsReadOnly", New ConvertorCase With {.DatasetFactory = Function() New ChainsDatasetReadOnly(), .ConvertorFactory = Function() New ChainsReadOnlyConvertor()}},
+        {"Wholesalers", New ConvertorCase With {.DatasetFactory = Function() New WholesalersDataset(), .ConvertorFactory = Function() New WholesalerConvertor()}},
+        {"WholesalerReadOnly", New ConvertorCase With {.DatasetFactory = Function() New WholesalerDatasetReadOnly(), .ConvertorFactory = Function() New WholesalerReadOnlyConvertor()}},
+        {"PriceSurvey", New ConvertorCase With {.DatasetFactory = Function() New PriceSurveyDataset(), .ConvertorFactory = Function() New PriceSurveyConvertor()}},
+        {"GroupTraining", New ConvertorCase With {.DatasetFactory = Function() New GroupTrainingDataset(), .ConvertorFactory = Function() New GroupTrainingConvertor()}},
+        {"FI", New ConvertorCase With {.DatasetFactory = Function() New FIDataset(), .ConvertorFactory = Function() New FIConvertor()}},
+        {"VendorRisk", New ConvertorCase With {.DatasetFactory = Function() New VendorRiskDataset(), .ConvertorFactory = Function() New VendorRiskConvertor()}},
+        {"VendorPeerGroup", New ConvertorCase With {.DatasetFactory = Function() New VendorPeerGroupDataset(), .ConvertorFactory = Function() New VendorPeerGroupConvertor()}}}
 
     ''' <summary>The names of the cases whose convertors write back, for a Theory.</summary>
     Public Function Writers() As IEnumerable(Of Object())
@@ -162,6 +157,11 @@ Public Module Harness
         Return table.Rows(all.Where(Function(x) x.GetType() Is item.GetType()).ToList().IndexOf(item))
     End Function
 
+    ''' <summary>The item's property that carries the column, matched by name as the convertors name them.</summary>
+    Private Function PropertyFor(ByVal item As Object, ByVal column As DataColumn) As PropertyInfo
+        Return item.GetType().GetProperty(column.ColumnName, BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.IgnoreCase)
+    End Function
+
     ''' <summary>
     ''' The item's properties whose value differs from the row's column of the same name; DBNull
     ''' counts as Nothing, String.Empty or Guid.Empty, and the given columns are passed over.
@@ -169,7 +169,7 @@ Public Module Harness
     Public Function Differences(ByVal item As Object, ByVal row As DataRow, ParamArray skip As String()) As List(Of String)
         Dim found As New List(Of String)
         For Each column As DataColumn In row.Table.Columns
-            Dim p = item.GetType().GetProperty(column.ColumnName, BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.IgnoreCase)
+            Dim p = PropertyFor(item, column)
             If p Is Nothing OrElse skip.Contains(column.ColumnName) Then Continue For
             Dim expected = If(row.IsNull(column), Nothing, row(column))
             Dim actual = p.GetValue(item)
@@ -261,12 +261,12 @@ Public Module Harness
         Next
         SetFlags(changed, False, True)
         SetFlags(added, True, False)
+        changed = changed.Where(Function(x) c.Written(ds.Tables(x.GetType().Name))).ToList()
         For Each item In changed
             Dim row = RowOf(ds, item, loaded)
-            If Not c.Written(row.Table) Then Continue For
             expected(row) = DataRowState.Modified
             For Each column In WrittenColumns(row.Table)
-                Dim p = item.GetType().GetProperty(column.ColumnName, BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.IgnoreCase)
+                Dim p = PropertyFor(item, column)
                 If column.ColumnName <> "ID" AndAlso Not IsRelationKey(column) AndAlso p IsNot Nothing AndAlso p.CanWrite AndAlso
                     If(Nullable.GetUnderlyingType(p.PropertyType), p.PropertyType) Is column.DataType Then p.SetValue(item, Sample(column.DataType))
             Next
@@ -277,7 +277,7 @@ Public Module Harness
         For Each pair In expected
             Assert.True(pair.Value = pair.Key.RowState, pair.Key.Table.TableName & " row is " & pair.Key.RowState.ToString() & ", not " & pair.Value.ToString())
         Next
-        For Each item In changed.Where(Function(x) c.Written(ds.Tables(x.GetType().Name)))
+        For Each item In changed
             Dim table = ds.Tables(item.GetType().Name)
             Assert.Empty(Differences(item, RowOf(ds, item, loaded), table.Columns.Cast(Of DataColumn).Except(WrittenColumns(table)).Select(Function(x) x.ColumnName).ToArray()))
         Next
