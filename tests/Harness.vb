@@ -22,6 +22,11 @@ Public Class ConvertorCase
     Public Function Written(ByVal table As DataTable) As Boolean
         Return table.PrimaryKey.Length = 1 AndAlso Not ReadOnlyTables.Contains(table.TableName)
     End Function
+
+    ''' <summary>Whether the table of the item's type, in the dataset, is written.</summary>
+    Public Function Written(ByVal ds As DataSet, ByVal item As Object) As Boolean
+        Return Written(ds.Tables(item.GetType().Name))
+    End Function
 End Class
 
 ''' <summary>
@@ -230,7 +235,7 @@ Public Module Harness
         Dim added As New List(Of WICBusinessObject)
         For Each pair In KeptLists(entity).Zip(KeptLists(extra))
             Dim roots = pair.First
-            If roots.Count = 0 OrElse Not c.Written(ds.Tables(roots(0).GetType().Name)) Then Continue For
+            If roots.Count = 0 OrElse Not c.Written(ds, roots(0)) Then Continue For
             changed.Add(roots(0)) : changed.AddRange(Items(roots(0)))
             For Each root In roots.Cast(Of Object).Skip(1)
                 For Each item In Items(root).Prepend(root)
@@ -246,9 +251,9 @@ Public Module Harness
                     For Each list In KeptLists(owner)
                         Dim deleted = DeletedListOf(owner, list)
                         For Each item In list
-                            If deleted Is Nothing OrElse Not c.Written(ds.Tables(item.GetType().Name)) Then Continue For
+                            If deleted Is Nothing OrElse Not c.Written(ds, item) Then Continue For
                             deleted.Add(item)
-                            For Each gone In Items(item).Prepend(item).Where(Function(x) c.Written(ds.Tables(x.GetType().Name)))
+                            For Each gone In Items(item).Prepend(item).Where(Function(x) c.Written(ds, x))
                                 expected(RowOf(ds, gone, loaded)) = DataRowState.Deleted
                             Next
                         Next
@@ -261,7 +266,7 @@ Public Module Harness
         Next
         SetFlags(changed, False, True)
         SetFlags(added, True, False)
-        changed = changed.Where(Function(x) c.Written(ds.Tables(x.GetType().Name))).ToList()
+        changed = changed.Where(Function(x) c.Written(ds, x)).ToList()
         For Each item In changed
             Dim row = RowOf(ds, item, loaded)
             expected(row) = DataRowState.Modified

@@ -64,7 +64,7 @@ Public Class RuleTests
         Dim entity As Object = c.NewConvertor().LoadDatasetIntoCollection(ds)
         Dim loaded = Items(entity)
         Dim gone As New List(Of DataRow), kept As New List(Of DataRow)
-        For Each roots In KeptLists(entity).Where(Function(l) l.Count > 0 AndAlso c.Written(ds.Tables(l(0).GetType().Name)))
+        For Each roots In KeptLists(entity).Where(Function(l) l.Count > 0 AndAlso c.Written(ds, l(0)))
             DeletedListOf(entity, roots).Add(roots(0))
             gone.AddRange(Items(roots(0)).Prepend(roots(0)).Select(Function(i) RowOf(ds, i, loaded)).Where(Function(r) c.Written(r.Table)))
             kept.AddRange(Items(roots(1)).Prepend(roots(1)).Select(Function(i) RowOf(ds, i, loaded)))
