@@ -33,9 +33,10 @@ Public Class FIEBTRedemptionConvertor
     End Sub
     
     Private Sub LoadFiRedemption(ByVal tableFiRedemption As FIEBTRedemptionDataSet.FiRedemptionDataTable)
-        ' Rows also includes rows marked Deleted, and their values cannot be read. An empty
-        ' table yields an empty FiRedemptionList.
+        ' Rows also includes rows marked Deleted, whose values cannot be read, so they are
+        ' skipped. An empty table yields an empty FiRedemptionList.
         For Each rowFiRedemption As FIEBTRedemptionDataSet.FiRedemptionRow In tableFiRedemption.Rows
+            If rowFiRedemption.RowState = DataRowState.Deleted Then Continue For
             Dim thisFiRedemption As New FiRedemption
             ' Typed-row getters throw StrongTypingException on DBNull, so each column is
             ' tested with its Is...Null method before it is read.

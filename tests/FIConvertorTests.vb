@@ -22,6 +22,10 @@ Public Class FIConvertorTests
 
         Assert.Equal(2, entity.FiRedemptionList.Count)
         Assert.Null(entity.FiRedemptionList(0).CardNr)
+
+        Dim ds = Fill(New FIEBTRedemptionDataSet())
+        ds.FiRedemption.Rows(0).Delete()
+        Assert.Single(New FIEBTRedemptionConvertor().LoadDatasetIntoCollection(ds).FiRedemptionList)
     End Sub
 
 End Class
