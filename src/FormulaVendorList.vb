@@ -89,7 +89,7 @@ Public Class FormulaVendorList
     ''' </summary>
     <DataMember()> Public Overridable Property Wholesaler_ID() As Guid
         Get
-            Return _Wholesaler_ID.Value
+            Return _Wholesaler_ID.GetValueOrDefault()
         End Get
         Set(ByVal value As Guid)
             _Wholesaler_ID = New Nullable(Of Guid)(value)

@@ -37,4 +37,16 @@ Public Class ContractTests
         Assert.False(second.isNew)
     End Sub
 
+    <Fact>
+    Public Sub FormulaVendorListWithNoWholesalerSerializes()
+        Dim serializer As New DataContractSerializer(GetType(FormulaVendorList))
+        Using stream As New MemoryStream()
+            serializer.WriteObject(stream, New FormulaVendorList() With {.StoreName = "North Market"})
+            stream.Position = 0
+            Dim copy = CType(serializer.ReadObject(stream), FormulaVendorList)
+            Assert.Equal("North Market", copy.StoreName)
+            Assert.Equal(Guid.Empty, copy.Wholesaler_ID)
+        End Using
+    End Sub
+
 End Class
