@@ -48,6 +48,7 @@ Public Class ChainsConvertor
     ''' </summary>
     Private Sub LoadVendorChain(ByVal tableVendorChain As Datasets.ChainsDataset.VendorChainDataTable)
         For Each row As Datasets.ChainsDataset.VendorChainRow In tableVendorChain.Rows
+            If row.RowState = DataRowState.Deleted Then Continue For
             Dim newVendorChain As New VendorChain
             newVendorChain.ID = row.ID
             newVendorChain.Name = row.Name

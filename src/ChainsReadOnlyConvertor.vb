@@ -56,6 +56,7 @@ Public Class ChainsReadOnlyConvertor
     Private Sub LoadVendorChainReadOnly(ByVal tableVendorChainReadOnly As Services.VendorManagement.Datasets.ChainsDatasetReadOnly.VendorChainReadOnlyDataTable)
         Dim VendorChainReadOnlyRows As System.Data.DataRowCollection = tableVendorChainReadOnly.Rows
         For Each row As Services.VendorManagement.Datasets.ChainsDatasetReadOnly.VendorChainReadOnlyRow In VendorChainReadOnlyRows
+            If row.RowState = DataRowState.Deleted Then Continue For
             Dim obj As New VendorChainReadOnly
             obj.ID = row.ID
             obj.Name = row.Name

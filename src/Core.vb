@@ -192,6 +192,7 @@ Public Class WholesalerReadOnlyConvertor
         Dim rowsWholesalerReadOnly As DataRowCollection = tableWholesalerReadOnly.Rows
 
         For Each rowWholesalerReadOnly As TALMEBEX.Services.VendorManagement.Datasets.WholesalerDatasetReadOnly.WholesalerReadOnlyRow In rowsWholesalerReadOnly
+            If rowWholesalerReadOnly.RowState = DataRowState.Deleted Then Continue For
             Dim WholesalerReadOnly As WholesalerReadOnly = New WholesalerReadOnly()
             WholesalerReadOnly.ID = rowWholesalerReadOnly.ID
             ' Name and Status are read without a null check; a typed row throws on reading a

@@ -58,6 +58,7 @@ Public Class FIConvertor
         Dim newFI As FI
 
         For Each thisFI In tableFI.Rows
+            If thisFI.RowState = DataRowState.Deleted Then Continue For
             newFI = New FI
             newFI.ID = thisFI.ID
             newFI.FI_Nr = thisFI.FI_Nr

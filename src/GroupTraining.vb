@@ -50,6 +50,7 @@ Public Class GroupTrainingConvertor
 
 	Private Sub LoadTVendor(ByVal tableTVendor As GroupTrainingDataset.TVendorDataTable)
 		For Each row As GroupTrainingDataset.TVendorRow In tableTVendor.Rows
+			If row.RowState = DataRowState.Deleted Then Continue For
 			Dim thisTVendor As New TVendor
 			thisTVendor.ID = row.ID
 			thisTVendor.LA_ID = row.LA_ID
@@ -61,6 +62,7 @@ Public Class GroupTrainingConvertor
 
 	Private Sub LoadTraining(ByVal tableTraining As GroupTrainingDataset.TrainingDataTable)
 		For Each row As GroupTrainingDataset.TrainingRow In tableTraining.Rows
+			If row.RowState = DataRowState.Deleted Then Continue For
 			Dim thisTraining As New Training
 			thisTraining.ID = row.ID
 			thisTraining.Vend_ID = row.Vend_ID

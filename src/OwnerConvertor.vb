@@ -47,6 +47,7 @@ Public Class OwnerConvertor
     ''' </summary>
     Private Sub LoadVendorOwner(ByVal tableVendorOwner As VendorOwnerDataTable)
         For Each row As VendorOwnerRow In tableVendorOwner.Rows()
+            If row.RowState = DataRowState.Deleted Then Continue For
             Dim obj As New VendorOwner
             With obj
                 ' ID, Name and OwnershipTypeCd are read without a null check. The typed

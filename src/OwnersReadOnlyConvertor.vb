@@ -49,6 +49,7 @@ Public Class OwnersReadOnlyConvertor
         ' Appends to _entity's list, so it relies on LoadDatasetIntoCollection having created
         ' a fresh entity first.
         For Each rowVendorOwnerReadOnly In tableVendorOwnerReadOnly.Rows
+            If rowVendorOwnerReadOnly.RowState = DataRowState.Deleted Then Continue For
 
             ' Create the VendorOwnerReadOnly business object
             Dim VendorOwnerReadOnly As New VendorOwnerReadOnly

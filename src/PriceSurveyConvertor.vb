@@ -63,6 +63,7 @@ Public Class PriceSurveyConvertor
         ' Every row of the table becomes a survey list object, with its details loaded from the
         ' related detail rows.
         For Each rowSurveyList As Datasets.PriceSurveyDataset.SurveyListRow In tableSurveyList.Rows
+            If rowSurveyList.RowState = DataRowState.Deleted Then Continue For
             Dim objSurveyList As New BusinessObjects.SurveyList
             objSurveyList.ID = rowSurveyList.ID
             objSurveyList.Name = rowSurveyList.Name
@@ -283,6 +284,7 @@ Public Class PriceSurveyConvertor
         ' Products are read for display only. A null UPC or Quantity becomes Nothing, and a null
         ' ContainerSizeCd becomes String.Empty.
         For Each rowDetailProducts As Datasets.PriceSurveyDataset.DetailProductsRow In tableDetailProducts.Rows
+            If rowDetailProducts.RowState = DataRowState.Deleted Then Continue For
             Dim objDetailProducts As New BusinessObjects.DetailProducts
             ' Typed row accessors throw on a DBNull column, so each nullable column is tested
             ' first and a null becomes Nothing. Columns read without such a test must never be
@@ -304,6 +306,7 @@ Public Class PriceSurveyConvertor
     Private Sub LoadPeerGroupVendor(ByVal tablePeerGroupVendor As Datasets.PriceSurveyDataset.PeerGroupVendorDataTable)
         ' Peer-group vendors are read only. A null PGStoreTypeCd is read as String.Empty.
         For Each rowPeerGroupVendor As Datasets.PriceSurveyDataset.PeerGroupVendorRow In tablePeerGroupVendor.Rows
+            If rowPeerGroupVendor.RowState = DataRowState.Deleted Then Continue For
             Dim objPeerGroupVendor As New BusinessObjects.PeerGroupVendor
             objPeerGroupVendor.LA_ID = rowPeerGroupVendor.LA_ID
             objPeerGroupVendor.FFVendorID = rowPeerGroupVendor.FFVendorID
@@ -322,6 +325,7 @@ Public Class PriceSurveyConvertor
     Private Sub LoadContainerPeerGroupReadOnly(ByVal tableContainerPeerGroupReadOnly As Datasets.PriceSurveyDataset.ContainerPeerGroupReadOnlyDataTable)
         ' Read-only container peer groups are never written back by this class.
         For Each rowContainerPeerGroupReadOnly As Datasets.PriceSurveyDataset.ContainerPeerGroupReadOnlyRow In tableContainerPeerGroupReadOnly.Rows
+            If rowContainerPeerGroupReadOnly.RowState = DataRowState.Deleted Then Continue For
             Dim objContainerPeerGroupReadOnly As New BusinessObjects.ContainerPeerGroupReadOnly
             If rowContainerPeerGroupReadOnly.IsContainerSizeCdNull Then objContainerPeerGroupReadOnly.ContainerSizeCd = String.Empty Else objContainerPeerGroupReadOnly.ContainerSizeCd = rowContainerPeerGroupReadOnly.ContainerSizeCd
             objContainerPeerGroupReadOnly.Name = rowContainerPeerGroupReadOnly.Name
@@ -341,6 +345,7 @@ Public Class PriceSurveyConvertor
     Private Sub LoadPriceSurvey(ByVal tablePriceSurvey As Datasets.PriceSurveyDataset.PriceSurveyDataTable)
         ' Each price survey is loaded with its results, each result's details, and its vendors.
         For Each rowPriceSurvey As Datasets.PriceSurveyDataset.PriceSurveyRow In tablePriceSurvey.Rows
+            If rowPriceSurvey.RowState = DataRowState.Deleted Then Continue For
             Dim objPriceSurvey As New BusinessObjects.PriceSurvey
             objPriceSurvey.ID = rowPriceSurvey.ID
             objPriceSurvey.SL_ID = rowPriceSurvey.SL_ID
@@ -812,6 +817,7 @@ Public Class PriceSurveyConvertor
         ' A null StandardDeviation becomes Nothing. PriceAmt, Factor and EffectiveDt are read
         ' without a null test, so they must never be null in the data.
         For Each rowContainerPeerGroup As Datasets.PriceSurveyDataset.ContainerPeerGroupRow In tableContainerPeerGroup.Rows
+            If rowContainerPeerGroup.RowState = DataRowState.Deleted Then Continue For
             Dim objContainerPeerGroup As New BusinessObjects.ContainerPeerGroup
             objContainerPeerGroup.ID = rowContainerPeerGroup.ID
             objContainerPeerGroup.PCon_ID = rowContainerPeerGroup.PCon_ID
@@ -910,6 +916,7 @@ Public Class PriceSurveyConvertor
         ' A null SubCatLevelIn or StandardDeviation becomes Nothing. The other columns must never
         ' be null in the data.
         For Each rowDetailProductPGReadOnly As Datasets.PriceSurveyDataset.DetailProductPGReadOnlyRow In tableDetailProductPGReadOnly.Rows
+            If rowDetailProductPGReadOnly.RowState = DataRowState.Deleted Then Continue For
             Dim objDetailProductPGReadOnly As New BusinessObjects.DetailProductPGReadOnly
             objDetailProductPGReadOnly.ID = rowDetailProductPGReadOnly.ID
             objDetailProductPGReadOnly.DP_ID = rowDetailProductPGReadOnly.DP_ID
@@ -1014,6 +1021,7 @@ Public Class PriceSurveyConvertor
         ' Survey products are read flat from the whole table and are not grouped under their SV_ID
         ' parent.
         For Each rowSurveyProduct As Datasets.PriceSurveyDataset.SurveyProductRow In tableSurveyProduct.Rows
+            If rowSurveyProduct.RowState = DataRowState.Deleted Then Continue For
             Dim objSurveyProduct As New BusinessObjects.SurveyProduct
             objSurveyProduct.ID = rowSurveyProduct.ID
             objSurveyProduct.SV_ID = rowSurveyProduct.SV_ID

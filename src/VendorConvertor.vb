@@ -64,6 +64,7 @@ Partial Public Class VendorConvertor
         ' Builds one Vendor per row and loads every child list before the vendor is added to
         ' the entity.
         For Each curVendorRow In tableVendor.Rows
+            If curVendorRow.RowState = DataRowState.Deleted Then Continue For
             Dim obj As New Vendor
 
             obj.ID = curVendorRow.ID

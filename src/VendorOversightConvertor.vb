@@ -52,6 +52,7 @@ Public Class VendorOversightConvertor
     ''' </summary>
     Private Sub LoadVendorOversightCounts(ByVal tableVendorOversightCounts As VendorOversight.VendorOversightCountsDataTable)
         For Each rowVendorOversightCounts As VendorOversight.VendorOversightCountsRow In tableVendorOversightCounts.Rows
+            If rowVendorOversightCounts.RowState = DataRowState.Deleted Then Continue For
             Dim itemVendorOversightCounts As VendorOversightCounts = New VendorOversightCounts()
             If rowVendorOversightCounts.IsActiveNull Then
                 itemVendorOversightCounts.Active = Nothing
@@ -84,6 +85,7 @@ Public Class VendorOversightConvertor
     ''' </summary>
     Private Sub LoadVendorStatusAlerts(ByVal tableVendorStatusAlerts As VendorOversight.VendorStatusAlertsDataTable)
         For Each rowVendorStatusAlerts As VendorOversight.VendorStatusAlertsRow In tableVendorStatusAlerts.Rows
+            If rowVendorStatusAlerts.RowState = DataRowState.Deleted Then Continue For
             Dim itemVendorStatusAlerts As VendorStatusAlerts = New VendorStatusAlerts()
             itemVendorStatusAlerts.ID = rowVendorStatusAlerts.ID
             itemVendorStatusAlerts.FFVendorID = rowVendorStatusAlerts.FFVendorID
@@ -116,6 +118,7 @@ Public Class VendorOversightConvertor
     ''' </summary>
     Private Sub LoadVendorDateAlerts(ByVal tableVendorDateAlerts As VendorOversight.VendorDateAlertsDataTable)
         For Each rowVendorDateAlerts As VendorOversight.VendorDateAlertsRow In tableVendorDateAlerts.Rows
+            If rowVendorDateAlerts.RowState = DataRowState.Deleted Then Continue For
             Dim itemVendorDateAlerts As VendorDateAlerts = New VendorDateAlerts()
             If rowVendorDateAlerts.IsFFVendorIDNull Then
                 itemVendorDateAlerts.FFVendorID = Nothing

@@ -175,6 +175,7 @@ Public Class VendorParticipantRatioConvertor
 
     Private Sub LoadVendorParticipantRatio(ByVal tableVendorParticipantRatio As TALMEBEX.Services.VendorManagement.Datasets.VendorParticipantRatioDataset.VendorParticipantRatioDataTable)
         For Each rowVendorParticipantRatio As TALMEBEX.Services.VendorManagement.Datasets.VendorParticipantRatioDataset.VendorParticipantRatioRow In tableVendorParticipantRatio.Rows
+            If rowVendorParticipantRatio.RowState = DataRowState.Deleted Then Continue For
             Dim objVendorParticipantRatio As New VendorParticipantRatio
             ' A typed row's accessor throws StrongTypingException when its column is DBNull, so
             ' the two nullable columns are tested first.

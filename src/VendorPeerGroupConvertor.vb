@@ -59,6 +59,7 @@ Public Class VendorPeerGroupConvertor
     Private Sub LoadVendorPeerGroup(ByVal tableVendorPeerGroup As VendorPeerGroupDataset.VendorPeerGroupDataTable)
 
         For Each rowVendorPeerGroup As VendorPeerGroupDataset.VendorPeerGroupRow In tableVendorPeerGroup.Rows
+            If rowVendorPeerGroup.RowState = DataRowState.Deleted Then Continue For
             Dim itemVendorPeerGroup As VendorPeerGroup = New VendorPeerGroup()
             itemVendorPeerGroup.ID = rowVendorPeerGroup.ID
             itemVendorPeerGroup.RecordedDt = rowVendorPeerGroup.RecordedDt

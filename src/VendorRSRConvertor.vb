@@ -70,9 +70,10 @@ Public Class VendorRSRConvertor
 
     Private Sub LoadRSRVendor(ByVal tableRSRVendor As VendorRSRDataset.RSRVendorDataTable)
 
-        ' Every row is read through its current values, so the table is expected to hold no
-        ' rows marked Deleted. Reading a field of a deleted row throws.
+        ' Every row is read through its current values. Rows marked Deleted are skipped, since
+        ' reading a field of a deleted row throws.
         For Each thisRow As VendorRSRDataset.RSRVendorRow In tableRSRVendor.Rows
+            If thisRow.RowState = DataRowState.Deleted Then Continue For
 
             Dim thisRSRVendor As New RSRVendor()
 

@@ -58,6 +58,7 @@ Public Class VendorReadOnlyConvertor
         ' check must be non-null, because a typed row property throws on DBNull. These are ID,
         ' LA_ID, FFVendorID, StoreName and the insert/modify fields.
         For Each row As Datasets.VendorReadOnlyDataset.VendorReadOnlyRow In tableVendorReadOnly.Rows
+            If row.RowState = DataRowState.Deleted Then Continue For
             Dim VendorReadOnly As New VendorReadOnly
             VendorReadOnly.ID = row.ID
             VendorReadOnly.LA_ID = row.LA_ID

@@ -57,6 +57,7 @@ Public Class VendorRiskConvertor
     Private Sub LoadVendorRisk(ByVal tableVendorRisk As Datasets.VendorRiskDataset.VendorRiskDataTable)
 
         For Each row As Datasets.VendorRiskDataset.VendorRiskRow In tableVendorRisk.Rows
+            If row.RowState = DataRowState.Deleted Then Continue For
             Dim VendorRisk As New VendorRisk
             VendorRisk.ID = row.ID
             VendorRisk.Vend_ID = row.Vend_ID

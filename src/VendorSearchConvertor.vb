@@ -53,6 +53,7 @@ Public Class VendorSearchConvertor
         ' Results keep the table's row order, so any sorting must happen before the rows reach
         ' here.
         For Each row As Datasets.VendorSearchDataset.SearchVendorDatasetRow In tableSearchVendorDataset.Rows
+            If row.RowState = DataRowState.Deleted Then Continue For
             Dim SearchVendorDataset As New SearchVendorDataset
             SearchVendorDataset.ID = row.ID
             SearchVendorDataset.FFVendorID = row.FFVendorID

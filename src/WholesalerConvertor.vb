@@ -65,10 +65,11 @@ Public Class WholesalerConvertor
     ''' <summary>Loads Wholesaler table records into Wholesaler collection</summary>
     Private Sub LoadWholesaler(tableWholesaler As WholesalersDataset.WholesalerDataTable)
         Dim rows As DataRowCollection = tableWholesaler.Rows
-        ' Reading the fields of a row in Deleted state throws, so this table must hold no deleted
-        ' rows when it is read. Child rows reach the entity only through their parent's relation,
+        ' Reading the fields of a row in Deleted state throws, so deleted rows are skipped.
+        ' Child rows reach the entity only through their parent's relation,
         ' so child rows with no parent in this table are not loaded.
         For Each _row As WholesalersDataset.WholesalerRow In rows
+            If _row.RowState = DataRowState.Deleted Then Continue For
             ' Create new BO instance
             Dim _obj As New Wholesaler
             ' Load properties

@@ -55,6 +55,20 @@ Public Class RuleTests
         Next
     End Sub
 
+    ''' <summary>A root row marked Deleted is passed over by the load, as if the deletion were accepted.</summary>
+    <Theory>
+    <MemberData(NameOf(Writers), MemberType:=GetType(Harness))>
+    Public Sub RowsMarkedDeletedAreNotLoaded(ByVal name As String)
+        Dim c = Cases(name)
+        Dim ds = Fill(c.NewDataset())
+        For Each table In ds.Tables.Cast(Of DataTable).Where(Function(t) t.ParentRelations.Count = 0)
+            table.Rows(0).Delete()
+        Next
+        Dim pending = Items(c.NewConvertor().LoadDatasetIntoCollection(ds))
+        ds.AcceptChanges()
+        Assert.Equal(Items(c.NewConvertor().LoadDatasetIntoCollection(ds)).Count, pending.Count)
+    End Sub
+
     ''' <summary>A root item in a deleted list takes the rows of everything below it with its own.</summary>
     <Theory>
     <MemberData(NameOf(Writers), MemberType:=GetType(Harness))>
