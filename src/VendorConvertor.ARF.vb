@@ -170,93 +170,93 @@ Partial Public Class VendorConvertor
     ''' </summary>
     Private Sub LoadARFD4(ByVal rows() As VendorDataset.ARFD4Row, ByVal ARFD4List As ServiceList(Of ARFD4))
 
-        Dim row_so As ARFD4
+        Dim object_so As ARFD4
         For Each row_ri As VendorDataset.ARFD4Row In rows
 
 
-            row_so = New ARFD4
+            object_so = New ARFD4
 
-            row_so.ID = row_ri.ID
-            row_so.ARF_ID = row_ri.ARF_ID
+            object_so.ID = row_ri.ID
+            object_so.ARF_ID = row_ri.ARF_ID
             If row_ri.IsEBTC_IDNull Then
-                row_so.EBTC_ID = New Nullable(Of Guid)(Guid.Empty)
+                object_so.EBTC_ID = New Nullable(Of Guid)(Guid.Empty)
             Else
-                row_so.EBTC_ID = New Nullable(Of Guid)(row_ri.EBTC_ID)
+                object_so.EBTC_ID = New Nullable(Of Guid)(row_ri.EBTC_ID)
             End If
             If row_ri.IsEBTCI_IDNull Then
-                row_so.EBTCI_ID = New Nullable(Of Guid)(Guid.Empty)
+                object_so.EBTCI_ID = New Nullable(Of Guid)(Guid.Empty)
             Else
-                row_so.EBTCI_ID = New Nullable(Of Guid)(row_ri.EBTCI_ID)
+                object_so.EBTCI_ID = New Nullable(Of Guid)(row_ri.EBTCI_ID)
             End If
-            row_so.ClaimedAmt = row_ri.ClaimedAmt
-            row_so.DiscountAmt = row_ri.DiscountAmt
-            row_so.PaidAmt = row_ri.PaidAmt
-            row_so.MRCCd = row_ri.MRCCd
-            row_so.RecSeqNr = row_ri.RecSeqNr
+            object_so.ClaimedAmt = row_ri.ClaimedAmt
+            object_so.DiscountAmt = row_ri.DiscountAmt
+            object_so.PaidAmt = row_ri.PaidAmt
+            object_so.MRCCd = row_ri.MRCCd
+            object_so.RecSeqNr = row_ri.RecSeqNr
             If row_ri.IsTerminalNull Then
-                row_so.Terminal = Nothing
+                object_so.Terminal = Nothing
             Else
-                row_so.Terminal = row_ri.Terminal
+                object_so.Terminal = row_ri.Terminal
             End If
             If row_ri.IsIncludeVenAdjInNull Then
-                row_so.IncludeVenAdjIn = New Nullable(Of Boolean)
+                object_so.IncludeVenAdjIn = New Nullable(Of Boolean)
             Else
-                row_so.IncludeVenAdjIn = New Nullable(Of Boolean)(row_ri.IncludeVenAdjIn)
+                object_so.IncludeVenAdjIn = New Nullable(Of Boolean)(row_ri.IncludeVenAdjIn)
             End If
             If row_ri.IsOutsideHoursCdNull Then
-                row_so.OutsideHoursCd = String.Empty
+                object_so.OutsideHoursCd = String.Empty
             Else
-                row_so.OutsideHoursCd = row_ri.OutsideHoursCd
+                object_so.OutsideHoursCd = row_ri.OutsideHoursCd
             End If
-            row_so.InsertStfpID = row_ri.InsertStfpID
-            row_so.InsertDt = row_ri.InsertDt
-            row_so.ModifyStfpID = row_ri.ModifyStfpID
-            row_so.ModifyDt = row_ri.ModifyDt
+            object_so.InsertStfpID = row_ri.InsertStfpID
+            object_so.InsertDt = row_ri.InsertDt
+            object_so.ModifyStfpID = row_ri.ModifyStfpID
+            object_so.ModifyDt = row_ri.ModifyDt
             ' CardNr, MRCCodeDescription, ARFFileName and X993VersionCd are only read in this
             ' direction. UpdatetableARFD4Row does not set them, so those columns keep whatever the
             ' row already held.
             If row_ri.IsCardNrNull Then
-                row_so.CardNr = Nothing
+                object_so.CardNr = Nothing
             Else
-                row_so.CardNr = New Nullable(Of Decimal)(row_ri.CardNr)
+                object_so.CardNr = New Nullable(Of Decimal)(row_ri.CardNr)
             End If
             If row_ri.IsMRCCodeDescriptionNull Then
-                row_so.MRCCodeDescription = Nothing
+                object_so.MRCCodeDescription = Nothing
             Else
-                row_so.MRCCodeDescription = row_ri.MRCCodeDescription
+                object_so.MRCCodeDescription = row_ri.MRCCodeDescription
             End If
             If row_ri.IsARFFileNameNull Then
-                row_so.ARFFileName = Nothing
+                object_so.ARFFileName = Nothing
             Else
-                row_so.ARFFileName = row_ri.ARFFileName
+                object_so.ARFFileName = row_ri.ARFFileName
             End If
             If row_ri.IsX993VersionCdNull Then
-                row_so.X993VersionCd = String.Empty
+                object_so.X993VersionCd = String.Empty
             Else
-                row_so.X993VersionCd = row_ri.X993VersionCd
+                object_so.X993VersionCd = row_ri.X993VersionCd
             End If
-            row_so.TransmissionDtTime = row_ri.TransmissionDtTime
-            row_so.LocalTxnDtTime = row_ri.LocalTxnDtTime
+            object_so.TransmissionDtTime = row_ri.TransmissionDtTime
+            object_so.LocalTxnDtTime = row_ri.LocalTxnDtTime
             If row_ri.IsPOSCCNull Then
-                row_so.POSCC = Nothing
+                object_so.POSCC = Nothing
             Else
-                row_so.POSCC = row_ri.POSCC
+                object_so.POSCC = row_ri.POSCC
             End If
             If row_ri.IsTraceNrNull Then
-                row_so.TraceNr = New Nullable(Of Integer)
+                object_so.TraceNr = New Nullable(Of Integer)
             Else
-                row_so.TraceNr = New Nullable(Of Integer)(row_ri.TraceNr)
+                object_so.TraceNr = New Nullable(Of Integer)(row_ri.TraceNr)
             End If
             If row_ri.IsARFNameNull Then
-                row_so.ARFName = Nothing
+                object_so.ARFName = Nothing
             Else
-                row_so.ARFName = row_ri.ARFName
+                object_so.ARFName = row_ri.ARFName
             End If
 
             ' The E2 rows are loaded before the D4 object joins the list, so callers always see a
             ' complete claim line.
-            LoadARFE2(row_ri.GetARFE2Rows, row_so.ARFE2List)
-            ARFD4List.Add(row_so)
+            LoadARFE2(row_ri.GetARFE2Rows, object_so.ARFE2List)
+            ARFD4List.Add(object_so)
 
         Next
 
@@ -402,100 +402,100 @@ Partial Public Class VendorConvertor
     ''' </summary>
     Private Sub LoadARFE2(ByVal rows() As VendorDataset.ARFE2Row, ByVal ARFE2List As ServiceList(Of ARFE2))
 
-        Dim row_so As ARFE2
+        Dim object_so As ARFE2
         For Each row_ri As VendorDataset.ARFE2Row In rows
 
-            row_so = New ARFE2
+            object_so = New ARFE2
 
-            row_so.ID = row_ri.ID
-            row_so.ARFD4_ID = row_ri.ARFD4_ID
-            row_so.CategoryNr = row_ri.CategoryNr
-            row_so.SubCategoryNr = row_ri.SubCategoryNr
-            row_so.PurchasedUnits = row_ri.PurchasedUnits
+            object_so.ID = row_ri.ID
+            object_so.ARFD4_ID = row_ri.ARFD4_ID
+            object_so.CategoryNr = row_ri.CategoryNr
+            object_so.SubCategoryNr = row_ri.SubCategoryNr
+            object_so.PurchasedUnits = row_ri.PurchasedUnits
             If row_ri.IsDP_IDNull Then
-                row_so.DP_ID = New Nullable(Of Guid)(Guid.Empty)
+                object_so.DP_ID = New Nullable(Of Guid)(Guid.Empty)
             Else
-                row_so.DP_ID = New Nullable(Of Guid)(row_ri.DP_ID)
+                object_so.DP_ID = New Nullable(Of Guid)(row_ri.DP_ID)
             End If
             If row_ri.IsDPI_IDNull Then
-                row_so.DPI_ID = New Nullable(Of Guid)(Guid.Empty)
+                object_so.DPI_ID = New Nullable(Of Guid)(Guid.Empty)
             Else
-                row_so.DPI_ID = New Nullable(Of Guid)(row_ri.DPI_ID)
+                object_so.DPI_ID = New Nullable(Of Guid)(row_ri.DPI_ID)
             End If
-            row_so.ClaimedAmt = row_ri.ClaimedAmt
-            row_so.PaidAmt = row_ri.PaidAmt
-            row_so.MRCCd = row_ri.MRCCd
-            row_so.OrigAddSeqNr = row_ri.OrigAddSeqNr
+            object_so.ClaimedAmt = row_ri.ClaimedAmt
+            object_so.PaidAmt = row_ri.PaidAmt
+            object_so.MRCCd = row_ri.MRCCd
+            object_so.OrigAddSeqNr = row_ri.OrigAddSeqNr
             If row_ri.IsItemDiscountAmtNull Then
-                row_so.ItemDiscountAmt = New Nullable(Of Decimal)
+                object_so.ItemDiscountAmt = New Nullable(Of Decimal)
             Else
-                row_so.ItemDiscountAmt = New Nullable(Of Decimal)(row_ri.ItemDiscountAmt)
+                object_so.ItemDiscountAmt = New Nullable(Of Decimal)(row_ri.ItemDiscountAmt)
             End If
             If row_ri.IsUPCPLULengthNull Then
-                row_so.UPCPLULength = New Nullable(Of Byte)
+                object_so.UPCPLULength = New Nullable(Of Byte)
             Else
-                row_so.UPCPLULength = New Nullable(Of Byte)(row_ri.UPCPLULength)
+                object_so.UPCPLULength = New Nullable(Of Byte)(row_ri.UPCPLULength)
             End If
             If row_ri.IsIncludeVenAdjInNull Then
-                row_so.IncludeVenAdjIn = New Nullable(Of Boolean)
+                object_so.IncludeVenAdjIn = New Nullable(Of Boolean)
             Else
-                row_so.IncludeVenAdjIn = New Nullable(Of Boolean)(row_ri.IncludeVenAdjIn)
+                object_so.IncludeVenAdjIn = New Nullable(Of Boolean)(row_ri.IncludeVenAdjIn)
             End If
             ' A null HRVACd is read as String.Empty. The update path stores an empty string as
             ' null again.
             If row_ri.IsHRVACdNull Then
-                row_so.HRVACd = String.Empty
+                object_so.HRVACd = String.Empty
             Else
-                row_so.HRVACd = row_ri.HRVACd
+                object_so.HRVACd = row_ri.HRVACd
             End If
             If row_ri.IsPriceAmtNull Then
-                row_so.PriceAmt = New Nullable(Of Decimal)
+                object_so.PriceAmt = New Nullable(Of Decimal)
             Else
-                row_so.PriceAmt = New Nullable(Of Decimal)(row_ri.PriceAmt)
+                object_so.PriceAmt = New Nullable(Of Decimal)(row_ri.PriceAmt)
             End If
             If row_ri.IsStandardDeviationNull Then
-                row_so.StandardDeviation = New Nullable(Of Decimal)
+                object_so.StandardDeviation = New Nullable(Of Decimal)
             Else
-                row_so.StandardDeviation = New Nullable(Of Decimal)(row_ri.StandardDeviation)
+                object_so.StandardDeviation = New Nullable(Of Decimal)(row_ri.StandardDeviation)
             End If
-            row_so.InsertStfpID = row_ri.InsertStfpID
-            row_so.InsertDt = row_ri.InsertDt
-            row_so.ModifyStfpID = row_ri.ModifyStfpID
-            row_so.ModifyDt = row_ri.ModifyDt
+            object_so.InsertStfpID = row_ri.InsertStfpID
+            object_so.InsertDt = row_ri.InsertDt
+            object_so.ModifyStfpID = row_ri.ModifyStfpID
+            object_so.ModifyDt = row_ri.ModifyDt
             ' UPCPLUDesc, the display descriptions and MRCCodeDescription are only read in this
             ' direction. UpdatetableARFE2Row does not write them.
             If row_ri.IsUPCPLUDescNull Then
-                row_so.UPCPLUDesc = Nothing
+                object_so.UPCPLUDesc = Nothing
             Else
-                row_so.UPCPLUDesc = row_ri.UPCPLUDesc
+                object_so.UPCPLUDesc = row_ri.UPCPLUDesc
             End If
             If row_ri.IsDisplayFoodCategoryDescriptionNull Then
-                row_so.DisplayFoodCategoryDescription = Nothing
+                object_so.DisplayFoodCategoryDescription = Nothing
             Else
-                row_so.DisplayFoodCategoryDescription = row_ri.DisplayFoodCategoryDescription
+                object_so.DisplayFoodCategoryDescription = row_ri.DisplayFoodCategoryDescription
             End If
             If row_ri.IsDisplayFoodSubCategoryDescriptionNull Then
-                row_so.DisplayFoodSubcategoryDescription = Nothing
+                object_so.DisplayFoodSubcategoryDescription = Nothing
             Else
-                row_so.DisplayFoodSubcategoryDescription = row_ri.DisplayFoodSubCategoryDescription
+                object_so.DisplayFoodSubcategoryDescription = row_ri.DisplayFoodSubCategoryDescription
             End If
             If row_ri.IsMRCCodeDescriptionNull Then
-                row_so.MRCCodeDescription = Nothing
+                object_so.MRCCodeDescription = Nothing
             Else
-                row_so.MRCCodeDescription = row_ri.MRCCodeDescription
+                object_so.MRCCodeDescription = row_ri.MRCCodeDescription
             End If
             If row_ri.IsDisplayFoodSubCategoryDescriptionNull Then
-                row_so.DisplayFoodSubcategoryDescription = Nothing
+                object_so.DisplayFoodSubcategoryDescription = Nothing
             Else
-                row_so.DisplayFoodSubcategoryDescription = row_ri.DisplayFoodSubCategoryDescription
+                object_so.DisplayFoodSubcategoryDescription = row_ri.DisplayFoodSubCategoryDescription
             End If
             If row_ri.IsRequestedUnitsNull Then
-                row_so.RequestedUnits = New Nullable(Of Decimal)
+                object_so.RequestedUnits = New Nullable(Of Decimal)
             Else
-                row_so.RequestedUnits = New Nullable(Of Decimal)(row_ri.RequestedUnits)
+                object_so.RequestedUnits = New Nullable(Of Decimal)(row_ri.RequestedUnits)
             End If
 
-            ARFE2List.Add(row_so)
+            ARFE2List.Add(object_so)
 
         Next
 
@@ -627,84 +627,84 @@ Partial Public Class VendorConvertor
     ''' </summary>
     Private Sub LoadARFD5(ByVal rows() As VendorDataset.ARFD5Row, ByVal ARFD5List As ServiceList(Of ARFD5))
 
-        Dim row_so As ARFD5
+        Dim object_so As ARFD5
         For Each row_ri As VendorDataset.ARFD5Row In rows
 
-            row_so = New ARFD5
-            row_so.ID = row_ri.ID
-            row_so.ARF_ID = row_ri.ARF_ID
+            object_so = New ARFD5
+            object_so.ID = row_ri.ID
+            object_so.ARF_ID = row_ri.ARF_ID
             If row_ri.IsVendorAdj_IDNull Then
-                row_so.VendorAdj_ID = New Nullable(Of Guid)(Guid.Empty)
+                object_so.VendorAdj_ID = New Nullable(Of Guid)(Guid.Empty)
             Else
-                row_so.VendorAdj_ID = New Nullable(Of Guid)(row_ri.VendorAdj_ID)
+                object_so.VendorAdj_ID = New Nullable(Of Guid)(row_ri.VendorAdj_ID)
             End If
-            row_so.AdjustCd = row_ri.AdjustCd
-            row_so.AdjustAmt = row_ri.AdjustAmt
+            object_so.AdjustCd = row_ri.AdjustCd
+            object_so.AdjustAmt = row_ri.AdjustAmt
             If row_ri.IsCardNrNull Then
-                row_so.CardNr = New Nullable(Of Decimal)
+                object_so.CardNr = New Nullable(Of Decimal)
             Else
-                row_so.CardNr = New Nullable(Of Decimal)(row_ri.CardNr)
+                object_so.CardNr = New Nullable(Of Decimal)(row_ri.CardNr)
             End If
             If row_ri.IsOrigMessageTypeCdNull Then
-                row_so.OrigMessageTypeCd = String.Empty
+                object_so.OrigMessageTypeCd = String.Empty
             Else
-                row_so.OrigMessageTypeCd = row_ri.OrigMessageTypeCd
+                object_so.OrigMessageTypeCd = row_ri.OrigMessageTypeCd
             End If
             If row_ri.IsOrigSysTraceAuditNrNull Then
-                row_so.OrigSysTraceAuditNr = New Nullable(Of Integer)
+                object_so.OrigSysTraceAuditNr = New Nullable(Of Integer)
             Else
-                row_so.OrigSysTraceAuditNr = New Nullable(Of Integer)(row_ri.OrigSysTraceAuditNr)
+                object_so.OrigSysTraceAuditNr = New Nullable(Of Integer)(row_ri.OrigSysTraceAuditNr)
             End If
             If row_ri.IsOrigAcqInstIDNull Then
-                row_so.OrigAcqInstID = Nothing
+                object_so.OrigAcqInstID = Nothing
             Else
-                row_so.OrigAcqInstID = row_ri.OrigAcqInstID
+                object_so.OrigAcqInstID = row_ri.OrigAcqInstID
             End If
-            row_so.AdjustMemo = row_ri.AdjustMemo
-            row_so.InsertStfpID = row_ri.InsertStfpID
-            row_so.InsertDt = row_ri.InsertDt
+            object_so.AdjustMemo = row_ri.AdjustMemo
+            object_so.InsertStfpID = row_ri.InsertStfpID
+            object_so.InsertDt = row_ri.InsertDt
             If row_ri.IsOrigDtTimeNull Then
-                row_so.OrigDtTime = New Nullable(Of DateTime)
+                object_so.OrigDtTime = New Nullable(Of DateTime)
             Else
-                row_so.OrigDtTime = New Nullable(Of DateTime)(row_ri.OrigDtTime)
+                object_so.OrigDtTime = New Nullable(Of DateTime)(row_ri.OrigDtTime)
             End If
             If row_ri.IsMessageTypeCdNull Then
-                row_so.MessageTypeCd = String.Empty
+                object_so.MessageTypeCd = String.Empty
             Else
-                row_so.MessageTypeCd = row_ri.MessageTypeCd
+                object_so.MessageTypeCd = row_ri.MessageTypeCd
             End If
             If row_ri.IsMRCCdNull Then
-                row_so.MRCCd = String.Empty
+                object_so.MRCCd = String.Empty
             Else
-                row_so.MRCCd = row_ri.MRCCd
+                object_so.MRCCd = row_ri.MRCCd
             End If
             If row_ri.IsTransmissionDtTimeNull Then
-                row_so.TransmissionDtTime = New Nullable(Of DateTimeOffset)
+                object_so.TransmissionDtTime = New Nullable(Of DateTimeOffset)
             Else
-                row_so.TransmissionDtTime = New Nullable(Of DateTimeOffset)(row_ri.TransmissionDtTime)
+                object_so.TransmissionDtTime = New Nullable(Of DateTimeOffset)(row_ri.TransmissionDtTime)
             End If
             If row_ri.IsLocalTxnDtTimeNull Then
-                row_so.LocalTxnDtTime = New Nullable(Of DateTimeOffset)
+                object_so.LocalTxnDtTime = New Nullable(Of DateTimeOffset)
             Else
-                row_so.LocalTxnDtTime = New Nullable(Of DateTimeOffset)(row_ri.LocalTxnDtTime)
+                object_so.LocalTxnDtTime = New Nullable(Of DateTimeOffset)(row_ri.LocalTxnDtTime)
             End If
             If row_ri.IsInitiatingUserIDNull Then
-                row_so.InitiatingUserID = Nothing
+                object_so.InitiatingUserID = Nothing
             Else
-                row_so.InitiatingUserID = row_ri.InitiatingUserID
+                object_so.InitiatingUserID = row_ri.InitiatingUserID
             End If
             If row_ri.IsWorkstationIDNull Then
-                row_so.WorkstationID = Nothing
+                object_so.WorkstationID = Nothing
             Else
-                row_so.WorkstationID = row_ri.WorkstationID
+                object_so.WorkstationID = row_ri.WorkstationID
             End If
             If row_ri.IsARFNameNull Then
-                row_so.ARFName = Nothing
+                object_so.ARFName = Nothing
             Else
-                row_so.ARFName = row_ri.ARFName
+                object_so.ARFName = row_ri.ARFName
             End If
 
-            ARFD5List.Add(row_so)
+            ARFD5List.Add(object_so)
 
         Next
 
